@@ -341,31 +341,6 @@ Public Class SmartClientEmbeddedDB
     ' *** end 11/2/2021 ***********************************
 
     ' *** start 9/11/2020 ***********************************
-    Public Sub WritePropertySynchronizationSetting(ByVal strRecurringDay As String, ByVal strRecurringTime As String, ByVal strAcCusGroupID As String)
-        Dim dstEmbeddedDB As New DataSet
-        Dim dtbApplication As DataTable
-
-        Try
-            dstEmbeddedDB.ReadXml(Instance.DatasetFile)
-
-            dtbApplication = dstEmbeddedDB.Tables("AcApplication")
-
-            dtbApplication.Rows(0).Item("RecurringDay") = strRecurringDay
-            dtbApplication.Rows(0).Item("RecurringTime") = strRecurringTime
-            dtbApplication.Rows(0).Item("AcCusGroupID") = strAcCusGroupID
-
-            dtbApplication = Nothing
-            dstEmbeddedDB.AcceptChanges()
-            dstEmbeddedDB.WriteXml(Instance.DatasetFile)
-
-        Catch eError As Exception
-            MessageBox.Show(eError.ToString, "WritePropertySynchronizationSetting Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Finally
-            dstEmbeddedDB.Dispose()
-            RefreshProperty()
-            'End of try
-        End Try
-    End Sub
 
     Public Sub WritePropertyLastProcessDate(ByVal strLastProcessDate As String)
         Dim dstEmbeddedDB As New DataSet

@@ -322,6 +322,32 @@ Public Class SmartClientEmbeddedDB
         End Try
     End Sub
 
+    Public Sub WritePropertySynchronizationSetting(ByVal strRecurringDay As String, ByVal strRecurringTime As String, ByVal strAcCusGroupID As String)
+        Dim dstEmbeddedDB As New DataSet
+        Dim dtbApplication As DataTable
+
+        Try
+            dstEmbeddedDB.ReadXml(Instance.DatasetFile)
+
+            dtbApplication = dstEmbeddedDB.Tables("AcApplication")
+
+            dtbApplication.Rows(0).Item("RecurringDay") = strRecurringDay
+            dtbApplication.Rows(0).Item("RecurringTime") = strRecurringTime
+            dtbApplication.Rows(0).Item("AcCusGroupID") = strAcCusGroupID
+
+            dtbApplication = Nothing
+            dstEmbeddedDB.AcceptChanges()
+            dstEmbeddedDB.WriteXml(Instance.DatasetFile)
+
+        Catch eError As Exception
+            MessageBox.Show(eError.ToString, "WritePropertySynchronizationSetting Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Finally
+            dstEmbeddedDB.Dispose()
+            RefreshProperty()
+            'End of try
+        End Try
+    End Sub
+
     Public Sub WritePropertyLastProcessDate(ByVal strLastProcessDate As String)
         Dim Fds As New DataSet
         Try

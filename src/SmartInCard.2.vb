@@ -55,10 +55,6 @@ Public Class SmartInCard
     ''' </summary>
     Private Const PosType As String = "SMART"
     Private Const PosCode As String = "YOUR_POS_CODE"
-    ''' <summary>
-    ''' Created once and reused. DoLogin resets and refills it on each successful login.
-    ''' </summary>
-    Private FResponseResult As New DataTable
     Private Shared FInstance As SmartInCard
 
     Public Shared Function Instance() As SmartInCard
@@ -183,15 +179,6 @@ Public Class SmartInCard
         End Get
         Set(ByVal value As Integer)
             FiInCardType = value
-        End Set
-    End Property
-
-    Public Property ResponseResult() As DataTable
-        Get
-            Return FResponseResult
-        End Get
-        Set(ByVal Value As DataTable)
-            FResponseResult = Value
         End Set
     End Property
 

@@ -99,6 +99,11 @@ Public Class SmartInCard
     Remarks2 = 27
   End Enum
 
+    ''' <summary>
+    ''' Created once and reused. DoLogin resets and refills it on each successful login.
+    ''' </summary>
+    Private FResponseResult As New DataTable
+
   Private Shared FInstance As SmartInCard
 
   ''' <summary>
@@ -260,6 +265,15 @@ Public Class SmartInCard
       FMemberList = value
     End Set
   End Property
+
+    Public Property ResponseResult() As DataTable
+        Get
+            Return FResponseResult
+        End Get
+        Set(ByVal Value As DataTable)
+            FResponseResult = Value
+        End Set
+    End Property
 
   ''' <summary>
   ''' When iIncardType is 3, the activate, login, sales, void, redeem, balance and partial void

@@ -74,6 +74,132 @@ Public Class SmartInCardManager
     End Function
 
     ''' <summary>
+    ''' Use for json request 
+    ''' </summary>
+    ''' <param name="strMsg">error message</param>
+    ''' <returns>true/false</returns>
+    Public Function DoLogin(ByRef strMsg As String) As Boolean
+        ' Returns True whenever the reply Status is COMPLETE, even if stamp or package mapping
+        ' failed; such failures only add text to strMsg.
+        Dim strJsonResult As String
+        Dim objJsonData As Object
+        Try
+            SmartInCard.Instance().BuildCommandLogin()
+            strJsonResult = IncardRequest(SmartInCard.Instance().IncardCommandText, SmartInCard.Instance().InCardTransactionUrl)
+            If strJsonResult <> "" Then
+                objJsonData = JsonConvert.DeserializeObject(strJsonResult)
+                ' objJsonData is late-bound, so key lookups resolve at run time. A reply without
+                ' Status throws here, and the outer Catch turns that into False.
+                If objJsonData("Status").ToString() = "COMPLETE" Then
+                    ' The session code is stored before the tables are rebuilt, so it is kept even
+                    ' if the mapping below throws.
+                    SmartInCard.Instance().SesCode = objJsonData("SessionCode").ToString()
+
+                    'stamp mapping
+                    SmartInCard.Instance().StampList.Reset()
+                    ' Reset removes the columns as well as the rows. The columns must be added
+                    ' again on every login; adding them without the Reset would throw a
+                    ' duplicate-name error.
+                    SmartInCard.Instance().StampList.Columns.Add("AcINCardStampID", GetType(String))
+                    SmartInCard.Instance().StampList.Columns.Add("StampName", GetType(String))
+                    SmartInCard.Instance().StampList.Columns.Add("StampDescription", GetType(String))
+                    SmartInCard.Instance().StampList.Columns.Add("StampImage", GetType(String))
+                    SmartInCard.Instance().StampList.Columns.Add("StampImageBin", GetType(String))
+                    SmartInCard.Instance().StampList.Columns.Add("StampEnable", GetType(String))
+                    SmartInCard.Instance().StampList.Columns.Add("StampStartDate", GetType(Date))
+                    SmartInCard.Instance().StampList.Columns.Add("StampEndDate", GetType(Date))
+                    SmartInCard.Instance().StampList.Columns.Add("GiftConversionQty", GetType(Decimal))
+                    SmartInCard.Instance().StampList.Columns.Add("GiftExpiryDay", GetType(Integer))
+                    Try
+
+                        ' Stamp is an object keyed by name, not an array. It is parsed once only
+                        ' to get the keys, and each entry is then read from the original token at
+                        ' 59.
+                        Dim stjson As Dictionary(Of String, Object) = JsonConvert.DeserializeObject(Of Dictionary(Of String, Object))(objJsonData("terminalInfo")("Stamp2")("Stamp").ToString())
+                        If stjson IsNot Nothing Then
+                            ' A stamp with a missing field or a date or number that will not
+                            ' convert throws and ends the loop. Rows already added stay, and
+                            ' strMsg is replaced with the error text.
+                            For Each s As KeyValuePair(Of String, Object) In stjson
+
+                                Dim S1 As Object = objJsonData("terminalInfo")("Stamp2")("Stamp")(s.Key)
+
+                                'stamp list
+                                Dim dr As DataRow = SmartInCard.Instance().StampList.NewRow()
+                                dr("AcINCardStampID") = S1("StampBatchID").ToString()
+                                dr("StampName") = S1("StampName").ToString()
+                                dr("StampDescription") = S1("StampDescription").ToString()
+                                dr("StampImage") = S1("StampImg").ToString()
+                                dr("StampImageBin") = S1("StampImgEnc").ToString()
+                                dr("StampEnable") = S1("StampEnable").ToString()
+                                dr("StampStartDate") = CDate(S1("StampStartDate"))
+                                dr("StampEndDate") = CDate(S1("StampEndDate"))
+                                dr("GiftConversionQty") = CDec(S1("GiftConversionQty"))
+                                dr("GiftExpiryDay") = CInt(S1("GiftExpiryDay"))
+                                SmartInCard.Instance().StampList.Rows.Add(dr)
+                            Next
+                        End If
+                    Catch ex As Exception
+                        strMsg = ex.ToString()
+                    End Try
+
+                    'Card Package Mapping
+
+                    SmartInCard.Instance().PackageList.Reset()
+                    SmartInCard.Instance().PackageList.Columns.Add("AcINCardPackageID", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("AcINCardPackageDesc", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("PackageCode", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("PackageImage", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("CardType", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("MemberLevel", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("PriceLevel", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("DiscountLevel", GetType(String))
+                    SmartInCard.Instance().PackageList.Columns.Add("StampEnable", GetType(String))
+                    Try
+                        Dim strPkgJson As String = objJsonData("terminalInfo")("CardPackage").ToString()
+                        ' CardPackage is a JSON array. Json.NET fills SmartInCardPackage fields by
+                        ' matching JSON property names, ignoring case.
+                        Dim objPkgJson As SmartInCardPackage() = JsonConvert.DeserializeObject(Of SmartInCardPackage())(strPkgJson)
+                        If objPkgJson IsNot Nothing Then
+                            For Each pkg As SmartInCardPackage In objPkgJson
+                                ' packagelist
+                                Dim dr As DataRow = SmartInCard.Instance().PackageList.NewRow()
+                                dr("AcINCardPackageID") = pkg.PackageID
+                                dr("AcINCardPackageDesc") = pkg.PkgCardName
+                                dr("PackageCode") = pkg.PackageName
+                                dr("PackageImage") = pkg.PkgCardLogo
+                                dr("CardType") = pkg.PkgCardType
+                                dr("MemberLevel") = pkg.PkgMemberLevel
+                                dr("PriceLevel") = pkg.PkgPriceLevel
+                                dr("DiscountLevel") = pkg.PkgDiscountLevel
+                                dr("StampEnable") = pkg.PkgStampEn
+                                SmartInCard.Instance().PackageList.Rows.Add(dr)
+                            Next
+                        End If
+                    Catch ex As Exception
+                        ' Package errors are appended, so a stamp error written earlier is kept.
+                        strMsg += vbCrLf
+                        strMsg += ex.ToString()
+                    End Try
+                Else
+                    strMsg += vbCrLf
+                    strMsg += "Connection failed."
+                    Return False
+                End If
+            Else
+                strMsg += vbCrLf
+                strMsg += "No connection."
+                Return False
+            End If
+            Return True
+        Catch ex As Exception
+            strMsg += vbCrLf
+            strMsg += ex.ToString()
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
     ''' Returns SessionCode when the status is COMPLETE and an empty string otherwise. Exceptions
     ''' from parsing are not caught here.
     ''' </summary>
