@@ -1,7 +1,7 @@
 Imports SmartINCardFileIntegration
-Namespace Global.SmartElviRixFileIntegration
+Namespace Global.SmartINCardFileIntegration
 Partial Class inc20000SetupWizard
-    Inherits SmartElviRixFileIntegration.smartScreenBase
+    Inherits SmartINCardFileIntegration.smartScreenBase
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
