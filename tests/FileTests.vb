@@ -1,4 +1,4 @@
-Imports SmartAccLibrary
+
 
 <TestFixture>
 Public Class FileTests

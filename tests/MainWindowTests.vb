@@ -62,3 +62,75 @@ Public Class MainWindowTests
         Assert.That(FMain.MdiChildren, [Is].Empty)
     End Sub
 End Class
+
+<TestFixture>
+Public Class MainWindowJobTests
+    Private FMain As inc00000
+
+    <TearDown>
+    Public Sub CloseWindow()
+        If FMain IsNot Nothing Then FMain.Dispose()
+        FMain = Nothing
+    End Sub
+
+    <Test>
+    Public Sub SetupConnectivityReloadsTheSettingsAfterTheWizardAndLogsInAgain()
+        UseFreshSettings()
+        FMain = ShowMainWindow()
+        WriteCompleteSettings(8000, "http://127.0.0.1:1/")
+        Dim closer As New Timer With {.Interval = 300}
+        Dim shown As Boolean = False
+        AddHandler closer.Tick, Sub()
+                                    For Each wizard As Form In Application.OpenForms.OfType(Of inc20000SetupWizard).ToList()
+                                        shown = True
+                                        wizard.Close()
+                                    Next
+                                End Sub
+        closer.Start()
+        FMain.biSetupConnectivity.PerformClick()
+        closer.Stop()
+        Assert.That(shown, [Is].True)
+        Assert.That(FMain.txtMerchantID.Text, [Is].EqualTo("M001"))
+        Assert.That(FMain.MdiChildren.OfType(Of inc10000IntegrationProcess).Count(), [Is].EqualTo(1))
+    End Sub
+
+    <Test>
+    Public Sub DynamicQueryShowsTheRowsOrTheErrors()
+        UseFreshSettings()
+        Using server As New StandInServer("SmartServer")
+            SmartConnectionLib.ResetInstance("http://127.0.0.1:" & server.Port & "/bin", "SmartIMSService")
+            FMain = ShowMainWindow()
+            Dim onKeyDown As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            onKeyDown.Invoke(FMain.txtICenterDatabase, {New KeyEventArgs(Keys.F12 Or Keys.Control)})
+            Pump()
+            Dim query As inc30000DynamicQuery = FMain.MdiChildren.OfType(Of inc30000DynamicQuery).Single()
+            query.txtQuery.Text = "SELECT AcCusGroupID, Description FROM AcCusGroup WHERE AcCusGroupID <> 'RETAIL'"
+            query.btnExecute.PerformClick()
+            Dim rows As DataTable = CType(query.gcResult.DataSource, DataTable)
+            Assert.That(rows.Rows.Cast(Of DataRow).Select(Function(r) r(0) & "|" & r(1)), [Is].EqualTo({"MEMBER|Loyalty members"}))
+            Assert.That(query.lblError.Text, [Is].Empty)
+
+            query.txtQuery.Text = "SELECT * FROM NoSuchTable"
+            query.btnExecute.PerformClick()
+            Assert.That(CType(query.gcResult.DataSource, DataTable).Rows.Count, [Is].EqualTo(0))
+            Assert.That(query.lblError.Text, Does.Contain("NoSuchTable"))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub CheckUpdatesStartsTheUpdaterWithTheProgramCommand()
+        UseFreshSettings()
+        Dim updater As String = IO.Path.Combine(OutputFolder, "SmartUpdater.exe")
+        Dim log As String = IO.Path.Combine(OutputFolder, "SmartUpdater.log")
+        File.Delete(log)
+        SmartClientEmbeddedDB.Instance.UpdateSmartUpdaterPath(updater)
+        FMain = ShowMainWindow()
+        FMain.biCheckUpdates.PerformClick()
+        For i As Integer = 1 To 100
+            If File.Exists(log) Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        SmartUpdaterInfo.KillSmartUpdater()
+        Assert.That(File.ReadAllText(log), Does.StartWith("ProgramName=SmartINCardFileIntegration;ProgramVersion=2020.2;ProgramBuild=0000;ProgramPath="))
+    End Sub
+End Class
