@@ -6,8 +6,10 @@ cd "$(dirname "$0")"
 dotnet build SmartINCardFileIntegration.slnx -v q -nologo || exit 1
 out=bin/Debug/net48
 mono stubs/SmartServer/$out/SmartServer.exe 8000 &
-servers=$!
-trap 'kill $servers 2>/dev/null' EXIT
+smart=$!
+mono stubs/INCardServer/$out/INCardServer.exe 8100 &
+incard=$!
+trap 'kill $smart $incard 2>/dev/null' EXIT
 run=(mono src/$out/SmartINCardFileIntegration.exe)
 [ -n "${DISPLAY:-}" ] || run=(xvfb-run -a "${run[@]}")
 MONO_IOMAP=all "${run[@]}"

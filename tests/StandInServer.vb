@@ -42,5 +42,7 @@ Public Class StandInServer
     Public Sub Dispose() Implements IDisposable.Dispose
         If Not FProcess.HasExited Then FProcess.Kill()
         FProcess.WaitForExit()
+        File.Delete(DataFile)
+        File.Delete(DataFile & ".journal")
     End Sub
 End Class
