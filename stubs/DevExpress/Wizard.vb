@@ -17,21 +17,46 @@ Namespace DevExpress.XtraWizard
 
     Public Class BaseWizardPage
         Inherits Panel
+
+        ''' <summary>What the wizard shows above the page.</summary>
+        Friend Overridable ReadOnly Property HeaderText As String
+            Get
+                Return Text
+            End Get
+        End Property
     End Class
 
     Public Class WizardPage
         Inherits BaseWizardPage
         Public Property DescriptionText As String
+
+        Friend Overrides ReadOnly Property HeaderText As String
+            Get
+                Return Text & vbCrLf & DescriptionText
+            End Get
+        End Property
     End Class
 
     Public Class WelcomeWizardPage
         Inherits BaseWizardPage
         Public Property IntroductionText As String
+
+        Friend Overrides ReadOnly Property HeaderText As String
+            Get
+                Return IntroductionText
+            End Get
+        End Property
     End Class
 
     Public Class CompletionWizardPage
         Inherits BaseWizardPage
         Public Property FinishText As String
+
+        Friend Overrides ReadOnly Property HeaderText As String
+            Get
+                Return FinishText
+            End Get
+        End Property
     End Class
 
     Public Class WizardCommandButtonClickEventArgs
@@ -59,6 +84,7 @@ Namespace DevExpress.XtraWizard
 
         Public Event NextClick As WizardCommandButtonClickEventHandler
 
+        Private ReadOnly FHeader As New Label With {.Dock = DockStyle.Top, .Height = 48, .Font = New Font(SystemFonts.DefaultFont, FontStyle.Bold)}
         Private ReadOnly FButtons As New FlowLayoutPanel With {.Dock = DockStyle.Bottom, .FlowDirection = FlowDirection.RightToLeft, .AutoSize = True}
         Private ReadOnly FCancel As New Button With {.Text = "Cancel", .Name = "btnCancel"}
         Private ReadOnly FFinish As New Button With {.Text = "Finish", .Name = "btnFinish"}
@@ -68,6 +94,7 @@ Namespace DevExpress.XtraWizard
         Public Sub New()
             FButtons.Controls.AddRange(New Control() {FCancel, FFinish, FNext, FBack})
             Controls.Add(FButtons)
+            Controls.Add(FHeader)
             AddHandler FBack.Click, Sub() SelectedPage = Pages(SelectedIndex - 1)
             AddHandler FNext.Click, Sub() MoveNext()
             AddHandler FFinish.Click, Sub() FindForm().Close()
@@ -104,6 +131,9 @@ Namespace DevExpress.XtraWizard
                 page.Dock = DockStyle.Fill
                 page.Visible = page Is SelectedPage
             Next
+            If SelectedPage Is Nothing Then Return
+            SelectedPage.BringToFront()
+            FHeader.Text = SelectedPage.HeaderText
             FBack.Enabled = SelectedIndex > 0
             FNext.Enabled = SelectedIndex < Pages.Count - 1
         End Sub
