@@ -1,3 +1,4 @@
+Imports System.Diagnostics
 <TestFixture>
 Public Class MainWindowTests
     Private FMain As inc00000
@@ -130,7 +131,10 @@ Public Class MainWindowJobTests
             If File.Exists(log) Then Exit For
             Threading.Thread.Sleep(100)
         Next
-        SmartUpdaterInfo.KillSmartUpdater()
+        ' Mono does not find the updater by its name, so it is stopped by its command line.
+        For Each started As Process In Process.GetProcesses().Where(Function(p) File.Exists("/proc/" & p.Id & "/cmdline") AndAlso File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains("SmartUpdater.exe"))
+            started.Kill()
+        Next
         Assert.That(File.ReadAllText(log), Does.StartWith("ProgramName=SmartINCardFileIntegration;ProgramVersion=2020.2;ProgramBuild=0000;ProgramPath="))
     End Sub
 End Class
