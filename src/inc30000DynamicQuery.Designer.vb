@@ -32,7 +32,6 @@ Partial Class inc30000DynamicQuery
         'btnExecute
         '
         Me.btnExecute.Dock = System.Windows.Forms.DockStyle.Top
-        Me.btnExecute.Image = My.Resources.Resources.data_find_32
         Me.btnExecute.Name = "btnExecute"
         Me.btnExecute.Size = New System.Drawing.Size(800, 40)
         Me.btnExecute.TabIndex = 1

@@ -61,19 +61,13 @@ End Class
 
 <TestFixture>
 Public Class IntegrationRunTests
-    Private FMain As inc00000
-
-    <TearDown>
-    Public Sub CloseWindow()
-        If FMain IsNot Nothing Then FMain.Dispose()
-        FMain = Nothing
-    End Sub
+    Inherits MainWindowFixture
 
     Private Function OpenIntegrationScreen(ByVal smart As StandInServer, ByVal incardUrl As String) As inc10000IntegrationProcess
         UseFreshSettings()
         WriteCompleteSettings(smart.Port, incardUrl)
         SmartClientEmbeddedDB.Instance.WritePropertyLastSuccessfulDate(Now.AddDays(-30).ToString("yyyy-MM-dd"))
-        FMain = ShowMainWindow()
+        ShowMainWindow()
         Return FMain.MdiChildren.OfType(Of inc10000IntegrationProcess).Single()
     End Function
 

@@ -1,13 +1,7 @@
 Imports System.Diagnostics
 <TestFixture>
 Public Class MainWindowTests
-    Private FMain As inc00000
-
-    <TearDown>
-    Public Sub CloseWindow()
-        If FMain IsNot Nothing Then FMain.Dispose()
-        FMain = Nothing
-    End Sub
+    Inherits MainWindowFixture
 
     Private Function ResultTexts() As Integer()
         Return {FMain.txtTest01_iCenterConnection.SelectedIndex, FMain.txtTest03_TerminalSetting.SelectedIndex, FMain.txtTest04_SynchronizationSetting.SelectedIndex}
@@ -16,7 +10,7 @@ Public Class MainWindowTests
     <Test>
     Public Sub IncompleteSettingsKeepTheWindowWithTheMessage()
         UseFreshSettings()
-        FMain = ShowMainWindow()
+        ShowMainWindow()
         Assert.That(FMain.lblConnectStatus.Visible, [Is].True)
         Assert.That(FMain.lblConnectStatus.Text, Does.StartWith("Integration setting incomplete"))
         Assert.That(ResultTexts(), [Is].EqualTo({1, 1, 1}))
@@ -28,7 +22,7 @@ Public Class MainWindowTests
     Public Sub CompleteSettingsOpenTheIntegrationScreenAndHideToTheTray()
         UseFreshSettings()
         WriteCompleteSettings(8000, "http://127.0.0.1:1/")
-        FMain = ShowMainWindow()
+        ShowMainWindow()
         Assert.That(ResultTexts(), [Is].EqualTo({0, 0, 0}))
         Dim screen As inc10000IntegrationProcess = FMain.MdiChildren.OfType(Of inc10000IntegrationProcess).Single()
         Assert.That(screen.txtProcessLog.Text, Does.StartWith("Next Sync Time: "))
@@ -56,7 +50,7 @@ Public Class MainWindowTests
     Public Sub SettingsOfAnotherComputerAreRejected()
         UseFreshSettings()
         WriteCompleteSettings(8000, "http://127.0.0.1:1/", "0000DEADBEEF")
-        FMain = ShowMainWindow()
+        ShowMainWindow()
         Assert.That(FMain.lblConnectStatus.Text, Does.Contain("not registered in this computer"))
         Assert.That(FMain.txtTest04_SynchronizationSetting.SelectedIndex, [Is].EqualTo(1))
         Assert.That(SmartClientEmbeddedDB.Instance.LastSuccessfulDate, [Is].EqualTo("01/01/1999"))
@@ -66,18 +60,12 @@ End Class
 
 <TestFixture>
 Public Class MainWindowJobTests
-    Private FMain As inc00000
-
-    <TearDown>
-    Public Sub CloseWindow()
-        If FMain IsNot Nothing Then FMain.Dispose()
-        FMain = Nothing
-    End Sub
+    Inherits MainWindowFixture
 
     <Test>
     Public Sub SetupConnectivityReloadsTheSettingsAfterTheWizardAndLogsInAgain()
         UseFreshSettings()
-        FMain = ShowMainWindow()
+        ShowMainWindow()
         WriteCompleteSettings(8000, "http://127.0.0.1:1/")
         Dim closer As New Timer With {.Interval = 300}
         Dim shown As Boolean = False
@@ -100,7 +88,7 @@ Public Class MainWindowJobTests
         UseFreshSettings()
         Using server As New StandInServer("SmartServer")
             SmartConnectionLib.ResetInstance("http://127.0.0.1:" & server.Port & "/bin", "SmartIMSService")
-            FMain = ShowMainWindow()
+            ShowMainWindow()
             Dim onKeyDown As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             onKeyDown.Invoke(FMain.txtICenterDatabase, {New KeyEventArgs(Keys.F12 Or Keys.Control)})
             Pump()
@@ -125,7 +113,7 @@ Public Class MainWindowJobTests
         Dim log As String = IO.Path.Combine(OutputFolder, "SmartUpdater.log")
         File.Delete(log)
         SmartClientEmbeddedDB.Instance.UpdateSmartUpdaterPath(updater)
-        FMain = ShowMainWindow()
+        ShowMainWindow()
         FMain.biCheckUpdates.PerformClick()
         For i As Integer = 1 To 100
             If File.Exists(log) Then Exit For

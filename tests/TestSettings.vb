@@ -39,10 +39,21 @@ Public Module TestScreens
         End With
     End Sub
 
-    Public Function ShowMainWindow() As inc00000
-        Dim main As New inc00000
-        main.Show()
-        Pump()
-        Return main
-    End Function
 End Module
+
+''' <summary>A fixture that shows the main window and closes it after each test.</summary>
+Public MustInherit Class MainWindowFixture
+    Protected FMain As inc00000
+
+    Protected Sub ShowMainWindow()
+        FMain = New inc00000
+        FMain.Show()
+        Pump()
+    End Sub
+
+    <TearDown>
+    Public Sub CloseWindow()
+        If FMain IsNot Nothing Then FMain.Dispose()
+        FMain = Nothing
+    End Sub
+End Class

@@ -447,7 +447,6 @@ Namespace DevExpress.XtraEditors
     ''' <summary>A text box; EditValue is its text.</summary>
     Public Class TextEdit
         Inherits TextBox
-        Implements ISupportInitialize
 
         Public Sub New()
             Properties = New RepositoryItemTextEdit With {.Owner = Me}
@@ -468,12 +467,6 @@ Namespace DevExpress.XtraEditors
                 Text = If(value Is Nothing, String.Empty, value.ToString())
             End Set
         End Property
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     Public Class MemoEdit
@@ -532,13 +525,10 @@ Namespace DevExpress.XtraEditors
             End Set
         End Property
 
-        Public Property DateTime As Date
+        Public ReadOnly Property DateTime As Date
             Get
                 Return If(EditValue Is Nothing, Date.MinValue, CDate(EditValue))
             End Get
-            Set(ByVal value As Date)
-                EditValue = value
-            End Set
         End Property
     End Class
 
@@ -556,20 +546,16 @@ Namespace DevExpress.XtraEditors
             Return value.ToLongTimeString()
         End Function
 
-        Public Property Time As Date
+        Public ReadOnly Property Time As Date
             Get
                 Return DateTime
             End Get
-            Set(ByVal value As Date)
-                DateTime = value
-            End Set
         End Property
     End Class
 
     ''' <summary>A combo box that raises QueryPopUp before its list opens.</summary>
     Public Class ComboBoxEdit
         Inherits ComboBox
-        Implements ISupportInitialize
 
         Public Event QueryPopUp As CancelEventHandler
 
@@ -583,31 +569,15 @@ Namespace DevExpress.XtraEditors
         Public Property ToolTipIconType As ToolTipIconType
         Public Property ToolTipTitle As String
 
-        Public Property EditValue As Object
-            Get
-                Return Text
-            End Get
-            Set(ByVal value As Object)
-                Text = If(value Is Nothing, String.Empty, value.ToString())
-            End Set
-        End Property
-
         Protected Overrides Sub OnDropDown(ByVal e As EventArgs)
             RaiseEvent QueryPopUp(Me, New CancelEventArgs)
             MyBase.OnDropDown(e)
-        End Sub
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
         End Sub
     End Class
 
     ''' <summary>A check box; EditValue is ValueChecked/ValueUnchecked when they are set, else Checked.</summary>
     Public Class CheckEdit
         Inherits CheckBox
-        Implements ISupportInitialize
 
         Public Sub New()
             Properties = New RepositoryItemCheckEdit With {.Owner = Me}
@@ -628,18 +598,11 @@ Namespace DevExpress.XtraEditors
                 Checked = If(Properties.ValueChecked Is Nothing, CBool(value), Equals(value, Properties.ValueChecked))
             End Set
         End Property
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>One radio button an item; EditValue is the chosen item's value, Text the same as text.</summary>
     Public Class RadioGroup
         Inherits FlowLayoutPanel
-        Implements ISupportInitialize
 
         Public Sub New()
             Properties = New RepositoryItemRadioGroup With {.Owner = Me}
@@ -648,9 +611,7 @@ Namespace DevExpress.XtraEditors
 
         Public ReadOnly Property Properties As RepositoryItemRadioGroup
         Public Property AllowHtmlTextInToolTip As DefaultBoolean
-        Public Property ToolTip As String
         Public Property ToolTipIconType As ToolTipIconType
-        Public Property ToolTipTitle As String
 
         Private Sub ShowItems()
             Controls.Clear()
@@ -692,18 +653,11 @@ Namespace DevExpress.XtraEditors
                 EditValue = value
             End Set
         End Property
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 
     ''' <summary>A progress bar; Position is kept within 0 and Properties.Maximum.</summary>
     Public Class ProgressBarControl
         Inherits ProgressBar
-        Implements ISupportInitialize
 
         Public Sub New()
             Properties = New RepositoryItemProgressBar With {.Owner = Me}
@@ -719,11 +673,5 @@ Namespace DevExpress.XtraEditors
                 Me.Value = Math.Max(Minimum, Math.Min(Maximum, value))
             End Set
         End Property
-
-        Public Sub BeginInit() Implements ISupportInitialize.BeginInit
-        End Sub
-
-        Public Sub EndInit() Implements ISupportInitialize.EndInit
-        End Sub
     End Class
 End Namespace

@@ -65,7 +65,6 @@ Namespace DevExpress.XtraWizard
             Me.Page = page
         End Sub
         Public ReadOnly Property Page As BaseWizardPage
-        Public Property Handled As Boolean
     End Class
 
     Public Delegate Sub WizardCommandButtonClickEventHandler(ByVal sender As Object, ByVal e As WizardCommandButtonClickEventArgs)
@@ -139,9 +138,8 @@ Namespace DevExpress.XtraWizard
         End Sub
 
         Private Sub MoveNext()
-            Dim e As New WizardCommandButtonClickEventArgs(SelectedPage)
-            RaiseEvent NextClick(Me, e)
-            If Not e.Handled Then SelectedPage = Pages(SelectedIndex + 1)
+            RaiseEvent NextClick(Me, New WizardCommandButtonClickEventArgs(SelectedPage))
+            SelectedPage = Pages(SelectedIndex + 1)
         End Sub
 
         Protected Overrides Sub OnControlAdded(ByVal e As ControlEventArgs)
