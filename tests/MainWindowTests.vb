@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 <TestFixture>
 Public Class MainWindowTests
     Inherits MainWindowFixture

@@ -1,4 +1,3 @@
-Imports System.Diagnostics
 Imports System.Net.Sockets
 
 ''' <summary>Starts a stand-in server from stubs/ on a free 127.0.0.1 port with its own data file
