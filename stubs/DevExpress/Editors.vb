@@ -83,9 +83,7 @@ Namespace DevExpress.XtraEditors.Controls
 
     Public Class EditorButton
         Public Sub New(ByVal kind As ButtonPredefines, ByVal caption As String, ByVal width As Integer, ByVal enabled As Boolean, ByVal visible As Boolean, ByVal isLeft As Boolean, ByVal imageLocation As ImageLocation, ByVal image As Image, ByVal shortcut As KeyShortcut, ByVal appearance As AppearanceObject, ByVal toolTip As String, ByVal tag As Object, ByVal superTip As Object, ByVal enableImageTransparency As Boolean)
-            Me.Kind = kind
         End Sub
-        Public ReadOnly Property Kind As ButtonPredefines
     End Class
 
     Public Class RadioGroupItem

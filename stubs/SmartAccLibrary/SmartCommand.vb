@@ -41,9 +41,7 @@ Namespace SmartAccLibrary
                     Throw New ArgumentException(String.Format("Parameter @{0} is not a number: {1}", name, text))
                 Case Else
                     Dim moment As Date
-                    If TypeOf value Is Date Then
-                        moment = CDate(value)
-                    ElseIf Not Date.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, moment) Then
+                    If Not Date.TryParse(text, CultureInfo.CurrentCulture, DateTimeStyles.None, moment) Then
                         Throw New ArgumentException(String.Format("Parameter @{0} is not a date: {1}", name, text))
                     End If
                     Return "'" & moment.ToString(If(type = "d"c, "yyyy-MM-dd", "yyyy-MM-ddTHH:mm:ss"), CultureInfo.InvariantCulture) & "'"
