@@ -51,7 +51,7 @@ Public Class SmartFileLogger
         Using fs As FileStream = New FileStream(Me.LOG_DIRECTORY + FileName, FileMode.Append, FileAccess.Write)
             Using writer As StreamWriter = New StreamWriter(fs)
                 ' Each entry is one line: time, title, message, then CRLF.
-                writer.Write(DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss") + " - " + title + " - " + msg + vbCrLf)
+                writer.Write(DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") + " - " + title + " - " + msg + vbCrLf)
                 writer.Close()
             End Using
             fs.Close()

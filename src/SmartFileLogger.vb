@@ -37,8 +37,8 @@ Public Class SmartFileLogger
 
       Using fs As New FileStream(LOG_DIRECTORY + LogFileName, FileMode.Append, FileAccess.Write)
         Using sr As New StreamWriter(fs)
-          ' hh is a 12-hour clock with no AM/PM marker, so 13:05:00 is written as 01:05:00.
-          sr.Write((System.DateTime.Now.ToString("yyyy-MM-dd hh:mm:ss") + " - " + title + " - " + msg + vbCrLf))
+          ' HH is the 24-hour clock, so 13:05:00 is not written as 01:05:00.
+          sr.Write((System.DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss") + " - " + title + " - " + msg + vbCrLf))
           sr.Close()
         End Using
         fs.Close()

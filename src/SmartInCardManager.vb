@@ -304,7 +304,12 @@ Public Class SmartInCardManager
                     sCurrentData &= strPostData(X)
                 Next
 
-                sResult = IncardRequest(strPostData, strUrl)
+                ' Sent again only in place of a session code that a later login has replaced, so a
+                ' refusal of the current session (or of a login, logout or activation, which carry
+                ' none) is returned as it is.
+                If sNewPostData <> "" AndAlso sNewPostData <> SmartInCard.Instance().SesCode Then
+                    sResult = IncardRequest(strPostData.Replace("=" & sNewPostData, "=" & SmartInCard.Instance().SesCode), strUrl)
+                End If
             End If
 
             Return sResult

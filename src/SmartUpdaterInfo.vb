@@ -271,6 +271,7 @@ Public Class SmartUpdaterInfo
                         Try
                             smartCmd.ExecuteNonQueryCommand(msgScript)
                         Catch ex As Exception
+                            msgScript.Add(ex.ToString())
                             Exit For
                         End Try
                     Next
@@ -279,20 +280,22 @@ Public Class SmartUpdaterInfo
                     If (msgScript.Count = 0) Then
                         ' Setting IsScriptRun to Y removes the script from the next startup's
                         ' query. The run count still goes up.
-                        smartCmd.SQL = "UPDATE AcSmartUpdater SET IsScriptRun = @IsScriptRun#s, ScriptRunCount = ScriptRunCount + 1, IsScriptRunHasError = @IsScriptRunHasError#s, ScriptRunDate=GetDate() WHERE ProductName = @ProductName#s AND ProductBuild = @ProductBuild#s AND ScriptSeq = @ScriptSeq#s "
+                        smartCmd.SQL = "UPDATE AcSmartUpdater SET IsScriptRun = @IsScriptRun#s, ScriptRunCount = ScriptRunCount + 1, IsScriptRunHasError = @IsScriptRunHasError#s, ScriptRunDate=GetDate() WHERE ProductName = @ProductName#s AND ProductVersion = @ProductVersion#s AND ProductBuild = @ProductBuild#s AND ScriptSeq = @ScriptSeq#s "
                         smartCmd.SetParameter("IsScriptRun", "Y")
                         smartCmd.SetParameter("IsScriptRunHasError", "N")
                         smartCmd.SetParameter("ProductName", resultRow("ProductName").ToString())
+                        smartCmd.SetParameter("ProductVersion", resultRow("ProductVersion").ToString())
                         smartCmd.SetParameter("ProductBuild", resultRow("ProductBuild").ToString())
                         smartCmd.SetParameter("ScriptSeq", resultRow("ScriptSeq").ToString())
                         smartCmd.ExecuteNonQueryCommand(msgScript)
                     Else
                         ' IsScriptRun stays N, so the script is retried next start. The error text
                         ' goes to ErrorLog, which holds up to 4000 characters.
-                        smartCmd.SQL = "UPDATE AcSmartUpdater SET ScriptRunCount = ScriptRunCount + 1, IsScriptRunHasError = @IsScriptRunHasError#s, ErrorLog = @ErrorLog#s, ScriptRunDate=GetDate() WHERE ProductName = @ProductName#s AND ProductBuild = @ProductBuild#s AND ScriptSeq = @ScriptSeq#s "
+                        smartCmd.SQL = "UPDATE AcSmartUpdater SET ScriptRunCount = ScriptRunCount + 1, IsScriptRunHasError = @IsScriptRunHasError#s, ErrorLog = @ErrorLog#s, ScriptRunDate=GetDate() WHERE ProductName = @ProductName#s AND ProductVersion = @ProductVersion#s AND ProductBuild = @ProductBuild#s AND ScriptSeq = @ScriptSeq#s "
                         smartCmd.SetParameter("IsScriptRunHasError", "Y")
                         smartCmd.SetParameter("ErrorLog", msgScript.Text)
                         smartCmd.SetParameter("ProductName", resultRow("ProductName").ToString())
+                        smartCmd.SetParameter("ProductVersion", resultRow("ProductVersion").ToString())
                         smartCmd.SetParameter("ProductBuild", resultRow("ProductBuild").ToString())
                         smartCmd.SetParameter("ScriptSeq", resultRow("ScriptSeq").ToString())
                         smartCmd.ExecuteNonQueryCommand(msgScript)

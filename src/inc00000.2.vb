@@ -126,7 +126,11 @@ Public Class SmartInCardManager
                     xsd += strPostData(i)
                 Next
 
-                strResult = IncardRequest(strPostData, strUrl)
+                ' Sent again only in place of a session code that a later login has replaced, so a
+                ' refusal of the current session is returned as it is.
+                If temp <> "" AndAlso temp <> SmartInCard.Instance().SesCode Then
+                    strResult = IncardRequest(strPostData.Replace("=" & temp, "=" & SmartInCard.Instance().SesCode), strUrl)
+                End If
             End If
             Return strResult
         Catch ex As Exception

@@ -170,6 +170,9 @@ Public Class inc10000IntegrationProcess
                 RefreshProcessLog("Unexpected error.", False)
                 RefreshProcessLog(ex.ToString(), False)
                 RefreshProcessLog("Next process date: " & NextSyncTime, False)
+                bIsAllowSync = True
+                tSync.Start()
+                UpdateAllowSetup(True)
             End Try
 
         End If
@@ -234,6 +237,7 @@ Public Class inc10000IntegrationProcess
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retrying for " & iCenterRetryCount - iCenterMemberCurrentCount & " time on " & CType(Now.AddMinutes(10), Date).ToLocalTime(), False)
                         Else
+                            IsINCardMemberSyncFailed = True
                             IsINCardMemberSync = True
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate(), False)
@@ -297,6 +301,7 @@ Public Class inc10000IntegrationProcess
                                 RefreshProcessLog("Failed to synchronize with Smart.", True)
                                 RefreshProcessLog("Retrying for " & iCenterRetryCount - iCenterStampCurrentCount & " time on " & CType(Now.AddMinutes(10), Date).ToLocalTime(), False)
                             Else
+                                IsINCardStampSyncFailed = True
                                 IsINCardStampSync = True
                                 RefreshProcessLog("Failed to synchronize with Smart.", True)
                                 RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate(), False)
@@ -310,6 +315,7 @@ Public Class inc10000IntegrationProcess
                             RefreshProcessLog("Failed to synchronize with INCard Server.", True)
                             RefreshProcessLog("Retrying for " & INCardRetryCount - INCardStampCurrentCount & " time on " & CType(Now.AddMinutes(10), Date).ToLocalTime(), False)
                         Else
+                            IsINCardStampSyncFailed = True
                             IsINCardStampSync = True
                             RefreshProcessLog("Failed to synchronize with INCard Server.", True)
                             RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate(), False)
@@ -812,7 +818,7 @@ Public Class inc10000IntegrationProcess
             If sizeB = -1 Then
                 output = err
             Else
-                Dim comma As String = Format(fileSize, "Standard").TrimEnd("0"c, "."c)
+                Dim comma As String = Format(fileSize, "#,0")
                 output = String.Format("{0} bytes ({1} bytes)", Math.Round(sizeB), comma)
             End If
         ElseIf fileSize >= KB And fileSize < MB Then
@@ -820,7 +826,7 @@ Public Class inc10000IntegrationProcess
             If sizeKB = -1 Then
                 output = err
             Else
-                Dim comma As String = Format(fileSize, "Standard").TrimEnd("0"c, "."c)
+                Dim comma As String = Format(fileSize, "#,0")
                 output = String.Format("{0} KB ({1} bytes)", Math.Round(sizeKB), comma)
             End If
         ElseIf fileSize >= MB And fileSize < GB Then
@@ -828,7 +834,7 @@ Public Class inc10000IntegrationProcess
             If sizeMB = -1 Then
                 output = err
             Else
-                Dim comma As String = Format(fileSize, "Standard").TrimEnd("0"c, "."c)
+                Dim comma As String = Format(fileSize, "#,0")
                 output = String.Format("{0} MB ({1} bytes)", Math.Round(sizeMB, 1), comma)
             End If
         ElseIf fileSize >= GB And fileSize < TB Then
@@ -836,7 +842,7 @@ Public Class inc10000IntegrationProcess
             If sizeGB = -1 Then
                 output = err
             Else
-                Dim comma As String = Format(fileSize, "Standard").TrimEnd("0"c, "."c)
+                Dim comma As String = Format(fileSize, "#,0")
                 output = String.Format("{0} GB ({1} bytes)", Math.Round(sizeGB, 1), comma)
             End If
         ElseIf fileSize >= TB And fileSize < PB Then
@@ -844,7 +850,7 @@ Public Class inc10000IntegrationProcess
             If sizeTB = -1 Then
                 output = err
             Else
-                Dim comma As String = Format(fileSize, "Standard").TrimEnd("0"c, "."c)
+                Dim comma As String = Format(fileSize, "#,0")
                 output = String.Format("{0} TB ({1} bytes)", Math.Round(sizeTB, 1), comma)
             End If
         Else

@@ -94,6 +94,7 @@ Public Class inc10000IntegrationProcess
     End Sub
 
     Private Sub btnSynchronizeNow_Click(sender As Object, e As EventArgs) Handles btnSynchronizeNow.Click
+        INCardLoginCurrentCount = INCardRetryCount
         INCardMemberCurrentCount = INCardRetryCount
         iCenterMemberCurrentCount = iCenterRetryCount
         INCardStampCurrentCount = INCardRetryCount
@@ -133,12 +134,14 @@ Public Class inc10000IntegrationProcess
                     INCardStampCurrentCount = INCardRetryCount
                     iCenterStampCurrentCount = iCenterRetryCount
                     INCardLoginCurrentCount = INCardRetryCount
+                    INCardPackageCurrentCount = INCardRetryCount
+                    iCenterPackageCurrentCount = iCenterRetryCount
                     IsINCardMemberSync = False
                     IsINCardStampSync = False
                     IsINCardPackageSync = False
                     IsINCardMemberSyncFailed = False
                     IsINCardStampSyncFailed = False
-                    IsINCardStampSyncFailed = False
+                    IsINCardPackageSyncFailed = False
                 End If
                 DoIntegration()
             Catch ex As Exception
@@ -147,6 +150,9 @@ Public Class inc10000IntegrationProcess
                 RefreshProcessLog("Unexpected error.")
                 RefreshProcessLog(ex.ToString)
                 RefreshProcessLog("Next process date: " & NextSyncTime)
+                bIsAllowSync = True
+                tSync.Start()
+                UpdateAllowSetup(True)
             End Try
         End If
     End Sub
@@ -212,6 +218,7 @@ Public Class inc10000IntegrationProcess
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retrying for " & iCenterRetryCount - iCenterStampCurrentCount & " time on " & Now.AddMinutes(10).ToLocalTime)
                         Else
+                            IsINCardStampSyncFailed = True
                             IsINCardStampSync = True
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate())
@@ -225,6 +232,7 @@ Public Class inc10000IntegrationProcess
                         RefreshProcessLog("Failed to synchronize with INCard Server.", True)
                         RefreshProcessLog("Retrying for " & INCardRetryCount - INCardStampCurrentCount & " time on " & Now.AddMinutes(10).ToLocalTime)
                     Else
+                        IsINCardStampSyncFailed = True
                         IsINCardStampSync = True
                         RefreshProcessLog("Failed to synchronize with INCard Server.", True)
                         RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate())
@@ -259,6 +267,7 @@ Public Class inc10000IntegrationProcess
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retrying for " & iCenterRetryCount - iCenterPackageCurrentCount & " time on " & Now.AddMinutes(10).ToLocalTime)
                         Else
+                            IsINCardPackageSyncFailed = True
                             IsINCardPackageSync = True
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate())
@@ -272,6 +281,7 @@ Public Class inc10000IntegrationProcess
                         RefreshProcessLog("Failed to synchronize with INCard Server.", True)
                         RefreshProcessLog("Retrying for " & INCardRetryCount - INCardPackageCurrentCount & " time on " & Now.AddMinutes(10).ToLocalTime)
                     Else
+                        IsINCardPackageSyncFailed = True
                         IsINCardPackageSync = True
                         RefreshProcessLog("Failed to synchronize with INCard Server.", True)
                         RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate())
@@ -308,6 +318,7 @@ Public Class inc10000IntegrationProcess
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retrying for " & iCenterRetryCount - iCenterMemberCurrentCount & " time on " & Now.AddMinutes(10).ToLocalTime)
                         Else
+                            IsINCardMemberSyncFailed = True
                             IsINCardMemberSync = True
                             RefreshProcessLog("Failed to synchronize with Smart.", True)
                             RefreshProcessLog("Retry limit reach. Next process date: " & NextProcessDate())
@@ -673,7 +684,8 @@ Public Class inc10000IntegrationProcess
             ' IsRequestSync is cleared only after both procedures reported no errors.
             Dim cmd4 As New SmartCommand("Update AcINCardCustomer Set IsRequestSync='N' Where IsRequestSync='Y'")
             cmd4.ExecuteNonQueryCommand(ErrMessageList)
-            Return True
+            If ErrMessageList.Count > 0 Then RefreshProcessLog(ErrMessageList.Text)
+            Return ErrMessageList.Count = 0
         Catch ex As Exception
             RefreshProcessLog("Error updating Smart member data.")
             RefreshProcessLog(ex.ToString)
@@ -802,8 +814,8 @@ Public Class inc10000IntegrationProcess
 
     ''' <summary>
     ''' Each range picks the largest unit that fits. For 1536 bytes, Math.Round(1.5) uses
-    ''' round-half-to-even and gives 2. "Standard" formatting gives "1,536.00", trimmed to "1,536"
-    ''' in a culture with those separators, so the result reads "2 KB (1,536 bytes)".
+    ''' round-half-to-even and gives 2. The exact count is grouped by thousands with no decimals,
+    ''' "1,536" in a culture with those separators, so the result reads "2 KB (1,536 bytes)".
     ''' </summary>
     Public Function ConvertSize(ByVal fileSize As Int64) As String
         Dim oneKB As Int64 = 1024
@@ -814,7 +826,6 @@ Public Class inc10000IntegrationProcess
 
         Dim ErrMsg As String = "File Size Error. Please Retry."
         Dim strData As String = String.Empty
-        Dim charT() As Char = {"0", "."}
 
         'if filesize is less than 1 KByte
         If (fileSize < oneKB) Then
@@ -823,7 +834,7 @@ Public Class inc10000IntegrationProcess
             If convByte = -1 Then
                 strData = ErrMsg
             Else
-                strByte = Format(fileSize, "Standard").TrimEnd(charT)
+                strByte = Format(fileSize, "#,0")
                 strData = String.Format("{0} bytes ({1} bytes)", Math.Round(convByte), strByte)
             End If
             'if filesize is less than 1 Mbyte but more than 1 KByte
@@ -833,7 +844,7 @@ Public Class inc10000IntegrationProcess
             If convByte = -1 Then
                 strData = ErrMsg
             Else
-                strByte = Format(fileSize, "Standard").TrimEnd(charT)
+                strByte = Format(fileSize, "#,0")
                 strData = String.Format("{0} KB ({1} bytes)", Math.Round(convByte), strByte)
             End If
             'if filesize is less than 1 Gbyte but more than 1 MByte
@@ -843,7 +854,7 @@ Public Class inc10000IntegrationProcess
             If convByte = -1 Then
                 strData = ErrMsg
             Else
-                strByte = Format(fileSize, "Standard").TrimEnd(charT)
+                strByte = Format(fileSize, "#,0")
                 strData = String.Format("{0} MB ({1} bytes)", Math.Round(convByte, 1), strByte)
             End If
         ElseIf (fileSize >= oneGB And fileSize < oneTB) Then
@@ -852,7 +863,7 @@ Public Class inc10000IntegrationProcess
             If convByte = -1 Then
                 strData = ErrMsg
             Else
-                strByte = Format(fileSize, "Standard").TrimEnd(charT)
+                strByte = Format(fileSize, "#,0")
                 strData = String.Format("{0} GB ({1} bytes)", Math.Round(convByte, 1), strByte)
             End If
         ElseIf (fileSize >= oneTB And fileSize < onePB) Then
@@ -861,7 +872,7 @@ Public Class inc10000IntegrationProcess
             If convByte = -1 Then
                 strData = ErrMsg
             Else
-                strByte = Format(fileSize, "Standard").TrimEnd(charT)
+                strByte = Format(fileSize, "#,0")
                 strData = String.Format("{0} TB ({1} bytes)", Math.Round(convByte, 1), strByte)
             End If
         Else
@@ -989,6 +1000,7 @@ Public Class inc10000IntegrationProcess
             RefreshProcessLog(result.totalFound & " records found...")
             iMemberCount = 0
             iMemberCount = Convert.ToInt32(CDec(result.totalFound))
+            SmartInCard.Instance.MemberList.Clear()
             If iMemberCount = 0 Then Return True
 
             Dim limitCount As Integer = SmartClientEmbeddedDB.Instance.MemberLimitPerBatch 'Set query record limit here

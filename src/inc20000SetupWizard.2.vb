@@ -265,6 +265,7 @@ Partial Public Class inc20000SetupWizard
                 SmartWaitProgress.Instance.ProgressShow("Activating...")
                 Dim strMac As String = getMacAddress()
                 If strMac = String.Empty Then
+                    SmartWaitProgress.Instance.ProgressHide()
                     Exit Sub
                 End If
 
@@ -307,7 +308,8 @@ Partial Public Class inc20000SetupWizard
                 ' what was activated.
                 txtMerchantID.Enabled = False
                 txtTerminalID.Enabled = False
-                txtSecureCode.Enabled = False
+                lblSecureCode.Visible = False
+                txtSecureCode.Visible = False
 
 
                 RefreshLabelStatus("Terminal information saved.", True)

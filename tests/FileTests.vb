@@ -29,4 +29,12 @@ Public Class FileTests
         Dim back As SerializeFileForm = GenericXmlSerializer.DeserializeObject(Of SerializeFileForm)(xml)
         Assert.That(back.RemoteDataset.Tables("T").Rows(0)("Name"), [Is].EqualTo("first"))
     End Sub
+
+    <Test>
+    Public Sub SizesEndingInZeroKeepTheirDigits()
+        UseFreshSettings()
+        Using screen As New inc10000IntegrationProcess
+            Assert.That({screen.ConvertSize(100), screen.ConvertSize(2048), screen.ConvertSize(1000)}, [Is].EqualTo({"100 bytes (100 bytes)", "2 KB (2,048 bytes)", "1000 bytes (1,000 bytes)"}))
+        End Using
+    End Sub
 End Class

@@ -57,6 +57,34 @@ Public Class INCardTests
             Assert.That(msg, Does.Contain("Connection failed."))
         End Using
     End Sub
+
+    <Test>
+    Public Sub ARefusedSessionIsNotSentAgainUnchanged()
+        Dim probe As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        probe.Start()
+        Dim port As Integer = CType(probe.LocalEndpoint, Net.IPEndPoint).Port
+        probe.Stop()
+        Dim requests As Integer = 0
+        Using listener As New Net.HttpListener
+            listener.Prefixes.Add("http://127.0.0.1:" & port & "/")
+            listener.Start()
+            ' Refuses the first five requests and accepts the sixth.
+            Threading.Tasks.Task.Run(Sub()
+                For i As Integer = 1 To 6
+                    Dim context As Net.HttpListenerContext = listener.GetContext()
+                    requests += 1
+                    Dim answer As String = If(i < 6, "Authorization failed (Please Login Again)", "{""Status"":""COMPLETE"",""SessionCode"":""S9"",""terminalInfo"":{}}")
+                    Dim bytes As Byte() = Text.Encoding.UTF8.GetBytes(answer)
+                    context.Response.OutputStream.Write(bytes, 0, bytes.Length)
+                    context.Response.Close()
+                Next
+            End Sub)
+            SmartInCard.Instance.InCardTransactionUrl = "http://127.0.0.1:" & port & "/"
+            Dim msg As String = ""
+            Assert.That(New SmartInCardManager().DoLogin(msg), [Is].False)
+            Assert.That(requests, [Is].EqualTo(1))
+        End Using
+    End Sub
 End Class
 
 <TestFixture>
@@ -71,11 +99,16 @@ Public Class IntegrationRunTests
         Return FMain.MdiChildren.OfType(Of inc10000IntegrationProcess).Single()
     End Function
 
-    ''' <summary>Synchronize Now, then the timer's run; gives the process log.</summary>
-    Private Function SynchronizeNow(ByVal screen As inc10000IntegrationProcess) As String
+    ''' <summary>Synchronize Now (or, with byTimer, the run the timer has set for later, brought
+    ''' forward to now), then the timer's run; gives the process log.</summary>
+    Private Function SynchronizeNow(ByVal screen As inc10000IntegrationProcess, Optional ByVal byTimer As Boolean = False) As String
         screen.txtProcessLog.Text = ""
         FMain.ShowToolStripMenuItem.PerformClick()
-        screen.btnSynchronizeNow.PerformClick()
+        If byTimer Then
+            GetType(inc10000IntegrationProcess).GetField("NextSyncTime", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(screen, Now)
+        Else
+            screen.btnSynchronizeNow.PerformClick()
+        End If
         Dim until As Date = Now.AddSeconds(60)
         Do
             Application.DoEvents()
@@ -118,6 +151,42 @@ Public Class IntegrationRunTests
             Assert.That(CDate(SmartClientEmbeddedDB.Instance.LastSuccessfulDate).Date, [Is].EqualTo(Today))
             Assert.That(log, Does.Contain("Next process date: "))
             Assert.That(screen.pbarMainProcess.Position, [Is].EqualTo(screen.pbarMainProcess.Properties.Maximum))
+
+            ' Nothing changed since: no member is written again.
+            Assert.That(SynchronizeNow(screen), Does.Contain("0 records found...").And.Contain("No record required to update."))
+            Assert.That(Text.RegularExpressions.Regex.Matches(smart.Journal, "pfAcINCardCustomerAddNewUpdateExists").Count, [Is].EqualTo(5))
+        End Using
+    End Sub
+
+    <Test>
+    Public Sub StampsAndPackagesThatRunOutOfRetriesStayFailedThatDayAndAreRetriedTheNext()
+        Using smart As New StandInServer("SmartServer"),
+              incard As New StandInServer("INCardServer", Sub(ds)
+                                                              ds.Tables("Terminal").Rows(0).ItemArray = {"M001", "T01", "", "SC-1", FirstMacAddress()}
+                                                              ds.Tables("Stamp").Rows(0)("StampImgEnc") = "https://example.com/stamps/coffee.png"
+                                                              ds.Tables("CardPackage").Rows(0)("PkgCardLogo") = "https://example.com/cards/gold.png"
+                                                          End Sub)
+            Dim screen As inc10000IntegrationProcess = OpenIntegrationScreen(smart, "http://127.0.0.1:" & incard.Port & "/api/INTransact.php")
+            Dim log As String = SynchronizeNow(screen)
+            For attempt As Integer = 1 To 3
+                Assert.That(log, Does.Contain("Error convert stamp image.").And.Contain("Retrying for " & attempt & " time"))
+                log = SynchronizeNow(screen, True)
+            Next
+            Assert.That(Text.RegularExpressions.Regex.Matches(log, "Retry limit reach").Count, [Is].EqualTo(2))
+
+            ' A later run the same day repeats both failures without trying again.
+            log = SynchronizeNow(screen, True)
+            Assert.That(log, Does.Not.Contain("Error convert"))
+            Dim stamps As String = log.Substring(0, log.IndexOf("Starting INCard Package Integration"))
+            Dim packages As String = log.Substring(stamps.Length, log.IndexOf("Starting INCard Member Integration") - stamps.Length)
+            For Each part As String In {stamps, packages}
+                Assert.That(part, Does.Contain("Retry limit reach").And.Not.Contain("Successfully perform"))
+            Next
+
+            ' The next day both get their retries again.
+            SmartClientEmbeddedDB.Instance.WritePropertyLastProcessDate(Now.AddDays(-1).ToString())
+            log = SynchronizeNow(screen, True)
+            Assert.That(Text.RegularExpressions.Regex.Matches(log, "Retrying for 1 time").Count, [Is].EqualTo(2))
         End Using
     End Sub
 
@@ -126,10 +195,12 @@ Public Class IntegrationRunTests
         Using smart As New StandInServer("SmartServer")
             Dim screen As inc10000IntegrationProcess = OpenIntegrationScreen(smart, "http://127.0.0.1:1/api/INTransact.php")
             For attempt As Integer = 1 To 3
-                Dim log As String = SynchronizeNow(screen)
+                Dim log As String = SynchronizeNow(screen, attempt > 1)
                 Assert.That(log, Does.Contain("Failed to connect to INCard server:").And.Contain("Retrying for " & attempt & " time on " & Now.AddMinutes(10).ToString().Substring(0, 8)))
             Next
-            Assert.That(SynchronizeNow(screen), Does.Contain("Retry limit reach. Next process date: "))
+            Assert.That(SynchronizeNow(screen, True), Does.Contain("Retry limit reach. Next process date: "))
+            ' Synchronize Now starts the retries again.
+            Assert.That(SynchronizeNow(screen), Does.Contain("Retrying for 1 time"))
         End Using
     End Sub
 End Class

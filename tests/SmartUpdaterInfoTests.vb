@@ -15,7 +15,7 @@ Public Class SmartUpdaterInfoTests
 
             Dim journal As String = server.Journal
             Assert.That(journal, Does.Contain("CREATE TABLE T1 (A int)").And.Contain("INSERT INTO T1 VALUES (1)"))
-            Assert.That(journal, Does.Contain("UPDATE AcSmartUpdater SET IsScriptRun = 'Y', ScriptRunCount = ScriptRunCount + 1, IsScriptRunHasError = 'N', ScriptRunDate=GetDate() WHERE ProductName = 'SmartINCardFileIntegration' AND ProductBuild = '0000' AND ScriptSeq = '2'"))
+            Assert.That(journal, Does.Contain("UPDATE AcSmartUpdater SET IsScriptRun = 'Y', ScriptRunCount = ScriptRunCount + 1, IsScriptRunHasError = 'N', ScriptRunDate=GetDate() WHERE ProductName = 'SmartINCardFileIntegration' AND ProductVersion = '2020.2' AND ProductBuild = '0000' AND ScriptSeq = '2'"))
             Assert.That(journal, Does.Contain("CREATE TABLE [dbo].[AcSmartUpdater]("))
         End Using
     End Sub
