@@ -717,8 +717,9 @@ Public Class inc10000IntegrationProcess
             ' leaves them set for the next attempt.
             Dim cmdCusReset As New SmartCommand("Update AcINCardCustomer Set IsRequestSync='N' Where IsRequestSync='Y'")
             cmdCusReset.ExecuteNonQueryCommand(ErrMsgList)
+            If ErrMsgList.Count > 0 Then RefreshProcessLog(ErrMsgList.Text(), False)
 
-            Return True
+            Return ErrMsgList.Count = 0
         Catch ex As Exception
             RefreshProcessLog("Error updating Smart member data.", False)
             RefreshProcessLog(ex.ToString(), False)
