@@ -39,6 +39,22 @@ Public Class SetupWizardTests
         End Get
     End Property
 
+    ''' <summary>Clicks the button and answers the message boxes it shows with the answers in turn; gives their captions.</summary>
+    Private Function ClickAnswering(ByVal button As Button, ByVal ParamArray answers As DialogResult()) As String()
+        Dim captions As New List(Of String)
+        Dim answerer As New Timer With {.Interval = 200}
+        AddHandler answerer.Tick, Sub()
+                                      For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.DialogResult = DialogResult.None).ToList()
+                                          box.DialogResult = answers(captions.Count)
+                                          captions.Add(box.Text)
+                                      Next
+                                  End Sub
+        answerer.Start()
+        button.PerformClick()
+        answerer.Stop()
+        Return captions.ToArray()
+    End Function
+
     <Test>
     Public Sub LoadShowsTheStoredSettingsAndShiftF1UnlocksAnActivatedTerminal()
         UseFreshSettings()
@@ -88,6 +104,32 @@ Public Class SetupWizardTests
         FWizard.tbPassword.Text = "wrong"
         FWizard.btnTestLogin.PerformClick()
         Assert.That(Status, Does.StartWith("Failed to login to Smart Database. Please input correct user name and password.").And.EndWith("|red"))
+    End Sub
+
+    <Test>
+    Public Sub ActivationStoresTheIssuedSecureCodeAndLocksTheTerminal()
+        UseFreshSettings()
+        Using incard As New StandInServer("INCardServer")
+            ShowWizard()
+            FWizard.wzMain.SelectedPage = FWizard.wzStep03
+            FWizard.rgINCardMode.EditValue = "1"
+            FWizard.txtLiveRegistration.Text = "http://127.0.0.1:" & incard.Port & "/INTransact.php"
+            FWizard.txtLiveTransaction.Text = FWizard.txtLiveRegistration.Text
+            FWizard.txtMerchantID.Text = "M001"
+            FWizard.txtTerminalID.Text = "T01"
+            FWizard.txtSecureCode.Text = "WRONG"
+            Assert.That(ClickAnswering(FWizard.btnSaveStep3Setting, DialogResult.Yes, DialogResult.OK), [Is].EqualTo({"Activate Terminal", "Activation Failed"}))
+            Assert.That(Status, [Is].EqualTo("Terminal Activation Failed.|red"))
+            Assert.That(SmartClientEmbeddedDB.Instance.SecureCode, [Is].Empty)
+
+            FWizard.txtSecureCode.Text = "ACT123"
+            Assert.That(ClickAnswering(FWizard.btnSaveStep3Setting, DialogResult.Yes), [Is].EqualTo({"Activate Terminal"}))
+            Assert.That(Status, [Is].EqualTo("Terminal information saved.|green"))
+            Assert.That(SmartClientEmbeddedDB.Instance.SecureCode, [Is].Not.Empty.And.Not.EqualTo("ACT123"))
+            Assert.That({FWizard.txtMerchantID.Enabled, FWizard.txtTerminalID.Enabled, FWizard.txtSecureCode.Visible}, [Is].EqualTo({False, False, False}))
+            Assert.That(Application.OpenForms.Cast(Of Form).Select(Function(f) f.Text), [Has].No.Member("Activating..."))
+            Assert.That(ClickAnswering(FWizard.btnSaveStep3Setting, DialogResult.OK), [Is].EqualTo({"Terminal Activated"}))
+        End Using
     End Sub
 
     <Test>
