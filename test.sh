@@ -12,7 +12,7 @@ Xvfb -displayfd 3 -nolisten tcp -screen 0 1280x1024x24 3>/tmp/xvfb-$$.num 2>/tmp
 xvfb=$!
 trap 'kill $xvfb 2>/dev/null; rm -f /tmp/xvfb-$$.*' EXIT
 for _ in $(seq 300); do [ -s /tmp/xvfb-$$.num ] && break; kill -0 $xvfb 2>/dev/null || break; sleep 0.1; done
-[ -s /tmp/xvfb-$$.num ] || { echo "Xvfb did not start:"; cat /tmp/xvfb-$$.log; exit 1; }
+[ -s /tmp/xvfb-$$.num ] || { echo "Xvfb did not start:"; cat /tmp/xvfb-$$.log; echo "0 passed, 1 failed"; exit 1; }
 DISPLAY=:$(cat /tmp/xvfb-$$.num) XAUTHORITY=/dev/null MONO_IOMAP=all mono "$runner" \
   tests/bin/Debug/net48/SmartINCardFileIntegration.Tests.dll --noresult --inprocess "$@" | tee /tmp/nunit-$$.txt
 line=$(grep -m1 "Test Count:" /tmp/nunit-$$.txt)
