@@ -1,5 +1,3 @@
-Imports SmartINCardFileIntegration
-Namespace Global.SmartINCardFileIntegration
 Partial Class inc20000SetupWizard
     Inherits SmartINCardFileIntegration.smartScreenBase
 
@@ -419,4 +417,3 @@ Partial Class inc20000SetupWizard
     End Sub
 
 End Class
-End Namespace
