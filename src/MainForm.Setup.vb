@@ -9,7 +9,7 @@ Partial Public Class MainForm
     ''' Order matters: stored properties are reloaded before the dashboard reads them. DoEvents lets
     ''' the form paint and MinimizeToTray(False) keeps it visible before PerformLogin runs.
     ''' </summary>
-    Private Sub cli00000_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub MainForm_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         DefaultBarAndDockingController1.Controller.LookAndFeel.SkinName = "Office 2007 Black"
         Me.Text = String.Format("{0} {1} Build {2}", "SmartINCardFileIntegration", "2016.1", "0000")
         SmartClientEmbeddedDB.Instance.RefreshProperty()
@@ -31,10 +31,10 @@ Partial Public Class MainForm
                 bAllowSyncData = False
                 PerformSignOut()
                 SmartLib.CloseAllMDI(Me)
-                Using mX As New inc20000SetupWizard
+                Using SetupWizard As New inc20000SetupWizard
                     ' The dialog result is ignored, so the steps below and the login run whether
                     ' the wizard was completed or cancelled.
-                    mX.ShowDialog()
+                    SetupWizard.ShowDialog()
                     ' The properties must be reloaded before the dashboard refresh and the
                     ' connection reset, or both would use the values from before the wizard.
                     SmartClientEmbeddedDB.Instance.RefreshProperty()

@@ -38,7 +38,7 @@ Public Class SmartInCard
     End Enum
 
     Private FIncardCommand As String
-    Private FMercharntID As String
+    Private FMerchantID As String
     Private FTerminalID As String
     Private FSecureCode As String
     Private FMacAddress As String
@@ -92,12 +92,12 @@ Public Class SmartInCard
         End Set
     End Property
 
-    Public Property MercharntID() As String
+    Public Property MerchantID() As String
         Get
-            Return FMercharntID
+            Return FMerchantID
         End Get
         Set(ByVal Value As String)
-            FMercharntID = Value
+            FMerchantID = Value
         End Set
     End Property
 
@@ -278,7 +278,7 @@ Public Class SmartInCard
         ' Values are inserted without URL encoding, so none of them may contain "&" or "=".
         ' Otherwise the service would receive extra or split fields.
         lCommandBuilder.Append(String.Format("command={0}", GetIncardCommandName(IncardCommandName.Login)))
-        lCommandBuilder.Append(String.Format("&merchantID={0}", Me.MercharntID))
+        lCommandBuilder.Append(String.Format("&merchantID={0}", Me.MerchantID))
         lCommandBuilder.Append(String.Format("&terminalID={0}", Me.TerminalID))
         lCommandBuilder.Append(String.Format("&PosType={0}", PosType))
         lCommandBuilder.Append(String.Format("&PosCode={0}", PosCode))
@@ -295,7 +295,7 @@ Public Class SmartInCard
         Dim lCommandBuilder As New System.Text.StringBuilder()
 
         lCommandBuilder.Append(String.Format("command={0}", GetIncardCommandName(IncardCommandName.Logout)))
-        lCommandBuilder.Append(String.Format("&merchantID={0}", Me.MercharntID))
+        lCommandBuilder.Append(String.Format("&merchantID={0}", Me.MerchantID))
         lCommandBuilder.Append(String.Format("&terminalID={0}", Me.TerminalID))
         lCommandBuilder.Append(String.Format("&PosType={0}", PosType))
         lCommandBuilder.Append(String.Format("&PosCode={0}", PosCode))

@@ -5,7 +5,7 @@
 Public Class SmartInCard
 
   Private FIncardCommand As String
-  Private FMercharntID As String
+  Private FMerchantID As String
   Private FTerminalID As String
   Private FSecureCode As String
   Private FMacAddress As String
@@ -144,12 +144,12 @@ Public Class SmartInCard
     End Set
   End Property
 
-  Public Property MercharntID As String
+  Public Property MerchantID As String
     Get
-      Return FMercharntID
+      Return FMerchantID
     End Get
     Set(value As String)
-      FMercharntID = value
+      FMerchantID = value
     End Set
   End Property
 
@@ -367,7 +367,7 @@ Public Class SmartInCard
     Dim sb As New System.Text.StringBuilder
 
     sb.Append(String.Format("command={0}", Me.GetIncardCommandName(IncardCommandName.Login)))
-    sb.Append(String.Format("&merchantID={0}", Me.MercharntID))
+    sb.Append(String.Format("&merchantID={0}", Me.MerchantID))
     sb.Append(String.Format("&terminalID={0}", Me.TerminalID))
     sb.Append(String.Format("&PosType={0}", PosType))
     sb.Append(String.Format("&PosCode={0}", PosCode))
@@ -387,7 +387,7 @@ Public Class SmartInCard
     Dim sb As New System.Text.StringBuilder
 
     sb.Append(String.Format("command={0}", Me.GetIncardCommandName(IncardCommandName.Logout)))
-    sb.Append(String.Format("&merchantID={0}", Me.MercharntID))
+    sb.Append(String.Format("&merchantID={0}", Me.MerchantID))
     sb.Append(String.Format("&terminalID={0}", Me.TerminalID))
     sb.Append(String.Format("&PosType={0}", PosType))
     sb.Append(String.Format("&PosCode={0}", PosCode))

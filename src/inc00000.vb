@@ -15,7 +15,7 @@ Public Class inc00000
     ''' Properties are reloaded from the embedded DB before the dashboard reads them. DoEvents lets
     ''' pending messages run before the form is hidden to the tray.
     ''' </summary>
-    Private Sub cli00000_Load(sender As Object, e As EventArgs) Handles Me.Load
+    Private Sub inc00000_Load(sender As Object, e As EventArgs) Handles Me.Load
         DefaultBarAndDockingController1.Controller.LookAndFeel.SkinName = "Office 2007 Black"
         Me.Text = String.Format("{0} {1} Build {2}", "Smart INCard Integration", "2020.2", "0000")
         SmartClientEmbeddedDB.Instance.RefreshProperty()

@@ -1159,7 +1159,7 @@ Public Class inc10000IntegrationProcess
             If SmartClientEmbeddedDB.Instance().SecureCode() <> String.Empty Then
                 ' An empty SecureCode means the terminal is not activated. Then the stamp phase
                 ' returns True and counts as done.
-                SmartInCard.Instance().MercharntID = SmartClientEmbeddedDB.Instance().MerchantID()
+                SmartInCard.Instance().MerchantID = SmartClientEmbeddedDB.Instance().MerchantID()
                 SmartInCard.Instance().TerminalID = SmartClientEmbeddedDB.Instance().TerminalID()
                 SmartInCard.Instance().SecureCode = SmartClientEmbeddedDB.Instance().SecureCode()
                 SmartInCard.Instance().MacAddress = SmartClientEmbeddedDB.Instance().MACAddress()

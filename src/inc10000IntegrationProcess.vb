@@ -697,13 +697,13 @@ Public Class inc10000IntegrationProcess
 #Region "Check Smart iCenter DynaMod Version Compatibility"
     Private Function iCenterPerformLogin() As Boolean
         Try
-            Dim strDummy As String
+            Dim strEncryptedPassword As String
             Dim b_Security As New SmartAccLibrary.SmartAcc.Security.SmartAccSecurity(SmartAccLibrary.SmartAccSecureKey.SmartTripleDesKey, SmartAccLibrary.SmartAccSecureKey.SmartTripleDesIV)
 
             'Encrypt password
-            strDummy = b_Security.Encrypt(SmartClientEmbeddedDB.Instance.LastPassword.ToLower)
+            strEncryptedPassword = b_Security.Encrypt(SmartClientEmbeddedDB.Instance.LastPassword.ToLower)
 
-            If SmartConnectionLib.Instance.SmartLoginService.Login(SmartClientEmbeddedDB.Instance.LastUserName, strDummy, SmartClientEmbeddedDB.Instance.LastDatabaseName, SmartConnectionLib.Instance.SmartUserInfo) Then
+            If SmartConnectionLib.Instance.SmartLoginService.Login(SmartClientEmbeddedDB.Instance.LastUserName, strEncryptedPassword, SmartClientEmbeddedDB.Instance.LastDatabaseName, SmartConnectionLib.Instance.SmartUserInfo) Then
                 Return True
             Else
                 RefreshProcessLog("Error Login to Smart.", True)
@@ -752,7 +752,7 @@ Public Class inc10000IntegrationProcess
             ' An empty SecureCode means the terminal is not activated. It is treated as a failed
             ' login, so it uses up login retries.
             If SmartClientEmbeddedDB.Instance.SecureCode <> String.Empty Then
-                SmartInCard.Instance.MercharntID = SmartClientEmbeddedDB.Instance.MerchantID
+                SmartInCard.Instance.MerchantID = SmartClientEmbeddedDB.Instance.MerchantID
                 SmartInCard.Instance.TerminalID = SmartClientEmbeddedDB.Instance.TerminalID
                 SmartInCard.Instance.SecureCode = SmartClientEmbeddedDB.Instance.SecureCode
                 SmartInCard.Instance.MacAddress = SmartClientEmbeddedDB.Instance.MACAddress

@@ -52,7 +52,7 @@ Partial Public Class inc20000SetupWizard
     ''' enables the last successful date. Only then can an activated terminal be re-activated, or
     ''' the last date be saved in Step 4.
     ''' </summary>
-    Private Sub cli20040SetupWizard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+    Private Sub inc20000SetupWizard_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Shift Then
             If e.KeyCode = Keys.F1 Then
                 dtLastSuccessfulDate.Enabled = True
@@ -65,7 +65,7 @@ Partial Public Class inc20000SetupWizard
         End If
     End Sub
 
-    Private Sub cli20040SetupWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub inc20000SetupWizard_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Reload from the embedded store so the form shows what was last saved, not cached values.
         SmartClientEmbeddedDB.Instance().RefreshProperty()
 

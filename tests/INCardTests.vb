@@ -13,7 +13,7 @@ Public Class INCardTests
         With SmartInCard.Instance
             .iIncardType = 1
             .InCardTransactionUrl = "http://127.0.0.1:" & server.Port & "/api/INTransact.php"
-            .MercharntID = "M001"
+            .MerchantID = "M001"
             .TerminalID = terminal
             .SecureCode = secureCode
             .MacAddress = Mac

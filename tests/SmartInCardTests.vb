@@ -3,7 +3,7 @@ Public Class SmartInCardTests
     Private Function Card(ByVal type As Integer) As SmartInCard
         Dim c As SmartInCard = SmartInCard.Instance
         c.iIncardType = type
-        c.MercharntID = "M1"
+        c.MerchantID = "M1"
         c.TerminalID = "T1"
         c.SecureCode = "S1"
         c.MacAddress = "AA"
