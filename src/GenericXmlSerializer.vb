@@ -7,15 +7,13 @@ Public Class GenericXmlSerializer
   Public Shared Function UTF8ByteArrayToString(characters As Byte()) As [String]
 
     Dim encoding As UTF8Encoding = New UTF8Encoding()
-    Dim constructedString As [String] = encoding.GetString(characters)
-    Return (constructedString)
+    Return encoding.GetString(characters)
   End Function
 
   Public Shared Function StringToUTF8ByteArray(pXmlString As [String]) As Byte()
 
     Dim encoding As UTF8Encoding = New UTF8Encoding()
-    Dim byteArray As Byte() = encoding.GetBytes(pXmlString)
-    Return byteArray
+    Return encoding.GetBytes(pXmlString)
   End Function
 
   ''' <summary>
@@ -30,7 +28,6 @@ Public Class GenericXmlSerializer
       Dim xs As New XmlSerializer(GetType(T))
       Dim writer As New XmlTextWriter(memoryStream, Encoding.UTF8)
       xs.Serialize(writer, obj)
-      memoryStream = DirectCast(writer.BaseStream, MemoryStream)
 
       Dim xmlString As [String] = UTF8ByteArrayToString(memoryStream.ToArray())
       memoryStream.Dispose()
@@ -49,7 +46,6 @@ Public Class GenericXmlSerializer
 
     Dim xs As New XmlSerializer(GetType(T))
     Dim memoryStream As New MemoryStream(StringToUTF8ByteArray(xml))
-    Dim writer As New XmlTextWriter(memoryStream, Encoding.UTF8)
     Dim settings As New XmlReaderSettings()
     settings.DtdProcessing = DtdProcessing.Prohibit
     settings.XmlResolver = Nothing

@@ -23,7 +23,7 @@ Public Class SmartInCardManager
             Dim JsonResult As String = IncardRequest(SmartInCard.Instance().IncardCommandText, SmartInCard.Instance().InCardTransactionUrl)
 
             If JsonResult <> "" Then
-                Dim outObject = DirectCast(JsonConvert.DeserializeObject(JsonResult), Object)
+                Dim outObject = JsonConvert.DeserializeObject(JsonResult)
                 If outObject("Status").ToString = "COMPLETE" Then
                     ' Reset drops the columns as well as the rows, so the columns are added again
                     ' on every login.

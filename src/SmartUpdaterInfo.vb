@@ -132,8 +132,7 @@ Public Class SmartUpdaterInfo
     ''' </summary>
     Public Shared Sub KillSmartUpdater()
         Dim pArrProcess() As Process = Process.GetProcessesByName("SmartUpdater")
-        Dim proc As New Process
-        For Each proc In pArrProcess
+        For Each proc As Process In pArrProcess
             proc.Kill()
             proc.WaitForExit()
         Next

@@ -17,7 +17,7 @@ Public Class inc00000
     ''' </summary>
     Private Sub inc00000_Load(sender As Object, e As EventArgs) Handles Me.Load
         DefaultBarAndDockingController1.Controller.LookAndFeel.SkinName = "Office 2007 Black"
-        Me.Text = String.Format("{0} {1} Build {2}", "Smart INCard Integration", "2020.2", "0000")
+        Me.Text = String.Format("{0} {1} Build {2}", "Smart INCard Integration", SmartUpdaterInfo.ProductVersion, SmartUpdaterInfo.ProductBuild)
         SmartClientEmbeddedDB.Instance.RefreshProperty()
         RefreshConnectionDashBoard()
         SmartFileLogger.Instance.WriteToLog("Open", "Program")
@@ -143,7 +143,7 @@ Public Class inc00000
                 Finc10000IntegrationProcess.IsFormOpened = True
                 Windows.Forms.Application.DoEvents()
                 SmartFileLogger.Instance.WriteToLog("Opened", "Integration Screen")
-                Me.Text = String.Format("{0} {1} Build {2}", "", "2020.2", "0000")
+                Me.Text = String.Format("{0} {1} Build {2}", "", SmartUpdaterInfo.ProductVersion, SmartUpdaterInfo.ProductBuild)
             End If
         Catch ex As Exception
             SmartFileLogger.Instance.WriteToLog("Unable to Open (0) " & vbNewLine & ex.ToString, "Integration Screen")

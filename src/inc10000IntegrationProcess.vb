@@ -13,7 +13,7 @@ Public Class inc10000IntegrationProcess
 
     Private FTPServerAddress As String = "ftp://tconnect.my/"
     Private FTPINCardPortal As String = SmartClientEmbeddedDB.Instance.LiveTransaction
-    Private FTPServerPort As Integer = "21"
+    Private FTPServerPort As Integer = 21
     Private FTPServerUserName As String = "YOUR_USERNAME"
     Private FTPServerPassword As String = "YOUR_PASSWORD"
     Private FTPDownloadPath As String = ""
@@ -731,7 +731,7 @@ Public Class inc10000IntegrationProcess
             End If
             ' Versions are compared as text, character by character, not as numbers. For example,
             ' "2018.2 Build 0001" passes because '2' sorts after '1' at the sixth character.
-            If "2018.1 Build 0014" > SmartUpdaterInfo.Instance.iCenterVersion Then
+            If SmartUpdaterInfo.iCenterCompatibleVersion > SmartUpdaterInfo.Instance.iCenterVersion Then
                 SmartConnectionLib.Instance.SmartLoginService.Logout()
                 RefreshProcessLog("DynaMod version is not compatible with the integration program. Please upgrade DynaMod to 2018.1 Build 0014.", True)
                 Return False
@@ -972,7 +972,7 @@ Public Class inc10000IntegrationProcess
             sbCommand.Append("&password=" & FTPServerPassword)
             sbCommand.Append("&merchantID=" & SmartClientEmbeddedDB.Instance.MerchantID)
             sbCommand.Append("&terminalID=" & SmartClientEmbeddedDB.Instance.TerminalID)
-            sbCommand.Append("&PosType=" & "SMART")
+            sbCommand.Append("&PosType=" & SmartInCard.PosType)
             sbCommand.Append("&PosCode=" & "YOUR_POS_CODE")
             sbCommand.Append("&secureCode=" & SmartInCard.Instance.SecureCode)
             sbCommand.Append("&MACID=" & SmartInCard.Instance.MacAddress)
@@ -1050,7 +1050,7 @@ Public Class inc10000IntegrationProcess
                 sbCommand.Append("&password=" & FTPServerPassword)
                 sbCommand.Append("&merchantID=" & SmartClientEmbeddedDB.Instance.MerchantID)
                 sbCommand.Append("&terminalID=" & SmartClientEmbeddedDB.Instance.TerminalID)
-                sbCommand.Append("&PosType=" & "SMART")
+                sbCommand.Append("&PosType=" & SmartInCard.PosType)
                 sbCommand.Append("&PosCode=" & "YOUR_POS_CODE")
                 sbCommand.Append("&secureCode=" & SmartInCard.Instance.SecureCode)
                 sbCommand.Append("&MACID=" & SmartInCard.Instance.MacAddress)
@@ -1434,7 +1434,7 @@ Public Class inc10000IntegrationProcess
                     RefreshProcessLog("Error convert stamp image.", True)
                     RefreshProcessLog(dr.Item("StampName").ToString & " - " & ex.ToString)
                 End Try
-                If ErrList.Count = 0 AndAlso ErrList.Count = 0 Then
+                If ErrList.Count = 0 Then
                     Dim sbPackageSQL As New System.Text.StringBuilder
                     sbPackageSQL.AppendLine("pfAcINCardStampAddNewUpdateExists @StampID#s,@StampName#s,@StampDescription#s,@StampEnable#s,@StampStartDate#t,@StampEndDate#t,@GiftConversionQty#n,@GiftExpiryDay#n,")
                     ' The hex literal is appended as raw text to fill the last procedure argument.
