@@ -1358,7 +1358,7 @@ Public Class inc10000IntegrationProcess
 
 #End Region
 
-#Region "FTP Stamp Synchronization Progress"
+#Region "Stamp Synchronization Progress"
     Private Function DoINCardStampSync() As Boolean
         Try
             If SmartClientEmbeddedDB.Instance.SecureCode <> String.Empty Then
@@ -1479,7 +1479,7 @@ Public Class inc10000IntegrationProcess
 
 #End Region
 
-#Region "FTP Package Synchronization Progress"
+#Region "Package Synchronization Progress"
     Private Function DoINCardPackageSync() As Boolean
         Try
             If SmartClientEmbeddedDB.Instance.SecureCode <> String.Empty Then

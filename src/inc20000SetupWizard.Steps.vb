@@ -158,7 +158,7 @@ Partial Public Class inc20000SetupWizard
         End Try
     End Function
 
-#Region "Step1"
+#Region "Step 1"
     Private Sub btnSaveStep01_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveStep01.Click
         If MessageBox.Show("Are you sure you want to save the settings?", "Save Settings", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) = System.Windows.Forms.DialogResult.Yes Then
             SmartClientEmbeddedDB.Instance().WritePropertyServerRegisterDetail(STR_AcServerConnectionName, txtAcServerProtocol.Text, txtAcServerIPHost.Text, txtAcServerPort.Text)
@@ -223,7 +223,7 @@ Partial Public Class inc20000SetupWizard
     End Sub
 #End Region
 
-#Region "Step 2"
+#Region "Step 2 and 3"
     Private Sub btnSaveStep2Setting_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveStep2Setting.Click
         Dim bCondition As Boolean = False
         'save all info
@@ -324,7 +324,7 @@ Partial Public Class inc20000SetupWizard
     End Sub
 #End Region
 
-#Region "Step3"
+#Region "Step 4"
     Private Sub txtAcCusGroupID_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtAcCusGroupID.KeyPress
         ' Typing is swallowed, so a customer group can only come from the list filled on popup.
         e.Handled = True
@@ -404,39 +404,22 @@ Partial Public Class inc20000SetupWizard
     ''' overwrites them.
     ''' </summary>
     Private Function VerifyStep1() As Boolean
-        Dim bIsCorrect As Boolean = False
-
-
-        bIsCorrect = PerformLogin()
-
-        Return bIsCorrect
+        Return PerformLogin()
     End Function
 
     Private Function VerifyStep2() As Boolean
-        Dim bIsCorrect As Boolean = False
-
-        bIsCorrect = (SmartClientEmbeddedDB.Instance().MerchantID <> String.Empty)
-
-        Return bIsCorrect
+        Return (SmartClientEmbeddedDB.Instance().MerchantID <> String.Empty)
     End Function
 
     Private Function VerifyStep3() As Boolean
-        Dim bIsCorrect As Boolean = False
-
-        bIsCorrect = (SmartClientEmbeddedDB.Instance().SecureCode <> String.Empty)
-
-        Return bIsCorrect
+        Return (SmartClientEmbeddedDB.Instance().SecureCode <> String.Empty)
     End Function
 
     Private Function VerifyStep4() As Boolean
-        Dim bIsCorrect As Boolean = False
-
-        bIsCorrect = (SmartClientEmbeddedDB.Instance().RecurringDay <> String.Empty _
+        Return (SmartClientEmbeddedDB.Instance().RecurringDay <> String.Empty _
         And SmartClientEmbeddedDB.Instance().RecurringTime <> String.Empty _
         And SmartClientEmbeddedDB.Instance().LastSuccessfulDate <> String.Empty _
         And SmartClientEmbeddedDB.Instance().AcCusGroupID <> String.Empty)
-
-        Return bIsCorrect
     End Function
 
     Private Sub btnVerify_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVerify.Click
